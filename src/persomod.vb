@@ -2,6 +2,13 @@ Module persomod
 
     Public SurfAnonyme As String
 
+    Public NS_ALLOWCOOKIES As Boolean
+    Public NS_IMAGE As Boolean
+    Public NS_JAVASCRIPT As Boolean
+    Public NS_ALLOWPOPUPS As Boolean
+    Public NS_USERAGENT As String
+    Public KI As Skybound.Gecko.GeckoWebBrowser
+
     'PARTIE REDUIT / AGRANDI
     Public REDUIT As Boolean
 
@@ -49,6 +56,7 @@ Module persomod
             Dim objResponse As System.Net.WebResponse = objRequest.GetResponse()
             objStreamReader = New System.IO.StreamReader(objResponse.GetResponseStream())
             Get_request = objStreamReader.ReadToEnd
+            objResponse.Close()
         Catch ex As Exception
             Get_request = ex.Message.ToString
 
