@@ -50,13 +50,14 @@ Module persomod
             Dim UseProxy As Boolean = Not (proxy = Nothing) And Not (proxyport = 0)
             Dim objStreamReader As System.IO.StreamReader
             Dim objRequest As System.Net.WebRequest = System.Net.WebRequest.Create(url)
+            If UseProxy Then objRequest.Proxy = New System.Net.WebProxy(proxy, proxyport)
 
             ' GetResponse throws for error HTTP statuses and network faults, which sends those
             ' cases to the Catch below.
-            Dim objResponse As System.Net.WebResponse = objRequest.GetResponse()
-            objStreamReader = New System.IO.StreamReader(objResponse.GetResponseStream())
-            Get_request = objStreamReader.ReadToEnd
-            objResponse.Close()
+            Using objResponse As System.Net.WebResponse = objRequest.GetResponse()
+                objStreamReader = New System.IO.StreamReader(objResponse.GetResponseStream())
+                Get_request = objStreamReader.ReadToEnd
+            End Using
         Catch ex As Exception
             Get_request = ex.Message.ToString
 

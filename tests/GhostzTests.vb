@@ -57,6 +57,7 @@ Public Class GhostzTests
     <Fact>
     Public Sub Get_request_gives_the_error_text_when_nothing_answers()
         Assert.Contains("refused", Get_request("http://127.0.0.1:1/", Nothing, 0))
+        Assert.Contains("refused", Get_request("http://www.galtavel.example/browser/verif/isitonline.txt", "127.0.0.1", 1))
     End Sub
 
     <Fact>
