@@ -25,10 +25,8 @@ Public Class demarre
         UNEFOISERREUR = True
 
         'CHUTES LIBERATION
-        TMP1 = Application.StartupPath
-        TMP1 = TMP1 & ""
         ' XPCOM must be initialized before any GeckoPreferences call below.
-        Xpcom.Initialize(TMP1)
+        Xpcom.Initialize(Application.StartupPath)
         PARFOIS = True
 
         ' Missing registry values fall back to True, so every feature starts enabled.
