@@ -44,7 +44,7 @@ Module persomod
     ''' Returns the response body as text, or on any failure the exception message instead, so
     ''' callers receive error text through the same result.
     ''' </summary>
-    Public Function Get_request(ByVal url As String, Optional ByVal proxy As String = Nothing, Optional ByVal proxyport As Integer = 0) As String ' execute HTTP GET request ans return server text response 
+    Public Function Get_request(ByVal url As String, Optional ByVal proxy As String = Nothing, Optional ByVal proxyport As Integer = 0) As String ' execute HTTP GET request and return server text response 
         Get_request = Nothing 'initialization
         Try
             Dim UseProxy As Boolean = Not (proxy = Nothing) And Not (proxyport = 0)
@@ -59,7 +59,7 @@ Module persomod
                 Get_request = objStreamReader.ReadToEnd
             End Using
         Catch ex As Exception
-            Get_request = ex.Message.ToString
+            Get_request = ex.Message
 
         End Try
 
